@@ -15,4 +15,12 @@ Public Interface IGlassColor
     Sub PressedState()
     Sub DisabledState()
 
+    ''' <summary>
+    ''' Colours of the state that the last of the subs above set, read by GlowButton as it paints.
+    ''' </summary>
+    ReadOnly Property TopColor() As Color
+    ReadOnly Property BottomColor() As Color
+    ReadOnly Property BorderColor() As Color
+    ReadOnly Property TextColor() As Color
+
 End Interface
