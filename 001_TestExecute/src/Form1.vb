@@ -25,9 +25,9 @@ Public Class Form1
             ' example, button 1 at (8,8) gives a start point of (1,1), and button 9 at (74,74)
             ' gives (67,67).
             Grid1.GlowStartPoint = New Point(Me.GlowButton1.Location.X - 7, Me.GlowButton1.Location.Y - 7)   'glow point is a little above and left of button
-            ' Each hovered button uses its own GlowStyles value. The numbers follow button order
-            ' over the buttons that set a glow, so Style1 is button 1 and Style8 is button 9.
-            Grid1.GlowStyle = Grid.GlowStyles.Style1    'do it.
+            ' Each hovered button uses its own GlowStyles value, named for its place in the grid,
+            ' so TopLeft is button 1 and BottomRight is button 9.
+            Grid1.GlowStyle = Grid.GlowStyles.TopLeft    'do it.
 
     End Sub
 
@@ -69,7 +69,7 @@ Public Class Form1
         Grid1.GlowStartPoint = New Point(Me.GlowButton2.Location.X - 7, Me.GlowButton2.Location.Y - 7)
         ' Same colour, start point and style order as button 1, with the point taken from button
         ' 2's location: (41,8) gives (34,1).
-        Grid1.GlowStyle = Grid.GlowStyles.Style2
+        Grid1.GlowStyle = Grid.GlowStyles.Top
 
     End Sub
 
@@ -97,7 +97,7 @@ Public Class Form1
 
         Grid1.GlowColor = Me.GlowButton3.LayerColor
         Grid1.GlowStartPoint = New Point(Me.GlowButton3.Location.X - 7, Me.GlowButton3.Location.Y - 7)
-        Grid1.GlowStyle = Grid.GlowStyles.Style3
+        Grid1.GlowStyle = Grid.GlowStyles.TopRight
 
     End Sub
 
@@ -127,7 +127,7 @@ Public Class Form1
 
         Grid1.GlowColor = Me.GlowButton4.LayerColor
         Grid1.GlowStartPoint = New Point(Me.GlowButton4.Location.X - 7, Me.GlowButton4.Location.Y - 7)
-        Grid1.GlowStyle = Grid.GlowStyles.Style4
+        Grid1.GlowStyle = Grid.GlowStyles.Left
 
     End Sub
 
@@ -198,9 +198,8 @@ Public Class Form1
 
         Grid1.GlowColor = Me.GlowButton6.LayerColor
         Grid1.GlowStartPoint = New Point(Me.GlowButton6.Location.X - 7, Me.GlowButton6.Location.Y - 7)
-        ' Style5 belongs to button 6, not button 5, because the style numbers run only over the
-        ' buttons that set a glow.
-        Grid1.GlowStyle = Grid.GlowStyles.Style5
+        ' Right belongs to button 6; button 5, the centre, sets no glow.
+        Grid1.GlowStyle = Grid.GlowStyles.Right
 
     End Sub
 
@@ -228,7 +227,7 @@ Public Class Form1
 
         Grid1.GlowColor = Me.GlowButton7.LayerColor
         Grid1.GlowStartPoint = New Point(Me.GlowButton7.Location.X - 7, Me.GlowButton7.Location.Y - 7)
-        Grid1.GlowStyle = Grid.GlowStyles.Style6
+        Grid1.GlowStyle = Grid.GlowStyles.BottomLeft
 
     End Sub
 
@@ -258,7 +257,7 @@ Public Class Form1
 
         Grid1.GlowColor = Me.GlowButton8.LayerColor
         Grid1.GlowStartPoint = New Point(Me.GlowButton8.Location.X - 7, Me.GlowButton8.Location.Y - 7)
-        Grid1.GlowStyle = Grid.GlowStyles.Style7
+        Grid1.GlowStyle = Grid.GlowStyles.Bottom
 
 
     End Sub
@@ -287,7 +286,7 @@ Public Class Form1
 
         Grid1.GlowColor = Me.GlowButton9.LayerColor
         Grid1.GlowStartPoint = New Point(Me.GlowButton9.Location.X - 7, Me.GlowButton9.Location.Y - 7)
-        Grid1.GlowStyle = Grid.GlowStyles.Style8
+        Grid1.GlowStyle = Grid.GlowStyles.BottomRight
 
     End Sub
 
