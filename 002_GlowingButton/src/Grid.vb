@@ -100,6 +100,9 @@ Public Class Grid
                 End Using
             End Using
         End If
+        ' Cells of 32 pixels plus a 1-pixel line fill the panel inside the glow margin: 116 pixels
+        ' give 3 cells.
+        _size = (Width - 2 * _GlowLength) \ 33
         ' The -1 keeps the right and bottom edges inside the control.
         e.Graphics.DrawRectangle(Pens.Black, (0 + _GlowLength), (0 + _GlowLength), Width - 1 - 2 * _GlowLength, Height - 1 - 2 * _GlowLength)
         For n = 1 To _size - 1
