@@ -104,7 +104,7 @@ Public Class Grid
         ' give 3 cells.
         _size = (Width - 2 * _GlowLength) \ 33
         ' The -1 keeps the right and bottom edges inside the control.
-        e.Graphics.DrawRectangle(Pens.Black, (0 + _GlowLength), (0 + _GlowLength), Width - 1 - 2 * _GlowLength, Height - 1 - 2 * _GlowLength)
+        e.Graphics.DrawRectangle(Pens.Black, _GlowLength, _GlowLength, Width - 1 - 2 * _GlowLength, Height - 1 - 2 * _GlowLength)
         For n = 1 To _size - 1
             ' Cells repeat every 33 pixels; with GlowLength 3, the first line sits at x = 36.
             e.Graphics.DrawLine(Pens.Black, (32 * n) + n + _GlowLength, 1 + _GlowLength, (32 * n) + n + _GlowLength, Height - 2 - _GlowLength)
